@@ -1,0 +1,7 @@
+Namespace My
+    Partial Friend Class MyApplication
+        Protected Overrides Sub OnCreateMainForm()
+            Me.MainForm = Global.Ruby___Item_Editor.ItemEditor
+        End Sub
+    End Class
+End Namespace
