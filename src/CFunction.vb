@@ -44,9 +44,9 @@ Module CFunction
             ' writes exactly one row.
             tmpData = Nothing
             For gIdx = 0 To TicketCount - 1
-                ' Empty ticket slots are skipped with no placeholder, so rows stay contiguous and
-                ' do not keep their array index.
-                If Not IsNothing(ResData.Ticket(gIdx)) Then
+                ' Empty (removed) ticket slots are skipped with no placeholder, so rows stay
+                ' contiguous and do not keep their array index.
+                If Not IsNothing(ResData.Ticket(gIdx).dwID) Then
                     tmpData &= ResData.Ticket(gIdx).dwID
                     tmpData &= vbTab
                     tmpData &= ResData.Ticket(gIdx).dwMapString
@@ -100,9 +100,9 @@ Module CFunction
             File.AppendAllText(INI.__FileName, RubyString & vbNewLine)
             tmpData = Nothing
             For gIdx = 0 To ItemCount - 1
-                ' Empty slots are skipped without a placeholder row, so a row's position in the
-                ' file need not match its array index.
-                If Not IsNothing(ResData.Item(gIdx)) Then
+                ' Empty (removed) slots are skipped without a placeholder row, so a row's position
+                ' in the file need not match its array index.
+                If Not IsNothing(ResData.Item(gIdx).dwID) Then
                     tmpData &= ResData.Item(gIdx).ver & vbTab
                     tmpData &= ResData.Item(gIdx).dwID & vbTab
                     tmpData &= ResData.Item(gIdx).szName & vbTab
@@ -228,7 +228,7 @@ Module CFunction
                     tmpData &= ResData.Item(gIdx).szTextFile & vbTab
                     tmpData &= ResData.Item(gIdx).szComment & vbTab
                     ' The version checks add up and only append trailing columns. Version 16 adds
-                    ' ten after szComment, 17 adds sixteen more, 18 adds nine and 19 adds two. The
+                    ' eleven after szComment, 17 adds fifteen more, 18 adds nine and 19 adds two. The
                     ' column order here is the file layout, so reordering or dropping a field
                     ' shifts every later column.
                     If (INI.__Version >= 16) Then
@@ -242,10 +242,10 @@ Module CFunction
                         tmpData &= ResData.Item(gIdx).nTargetMaxEnchant & vbTab
                         tmpData &= ResData.Item(gIdx).bResetBind & vbTab
                         tmpData &= ResData.Item(gIdx).nBindCondition & vbTab
+                        tmpData &= ResData.Item(gIdx).nResetBindCondition & vbTab
                     End If
 
                     If INI.__Version >= 17 Then
-                        tmpData &= ResData.Item(gIdx).nResetBindCondition & vbTab
                         tmpData &= ResData.Item(gIdx).dwHitActiveSkillId & vbTab
                         tmpData &= ResData.Item(gIdx).dwHitActiveSkillLv & vbTab
                         tmpData &= ResData.Item(gIdx).dwHitActiveSkillProb & vbTab

@@ -104,10 +104,10 @@ Module CItem
             Return 0
         End If
 
-        ' The stored value is divided by 100 before comparison, and each constant is an inclusive
-        ' upper bound. So "6" gives 0.06 and index 3 (Normal), while "7.5" gives 0.075 and index
-        ' 5.
-        Dim Sp As Double = (dwSpeed / 100)
+        ' The stored value is read as SetItemSpeed writes it, with a decimal point in any culture,
+        ' and each constant is an inclusive upper bound. So "0.06" gives index 3 (Normal), while
+        ' "0.075" gives index 5.
+        Dim Sp As Double = Val(dwSpeed)
         If Sp <= eItemSpeed.VerySlow Then
             Return 1
         ElseIf Sp <= eItemSpeed.Slow Then
@@ -438,8 +438,8 @@ Module CItem
         Select Case dwFlag
             Case "="
                 CB.Enabled = True
-                ' Text is assigned after SelectedIndex so the box ends up showing the flag code
-                ' itself.
+                ' Text is assigned after SelectedIndex, but a DropDownList box keeps showing the
+                ' list entry, which SetFlag turns back into its code.
                 CB.SelectedIndex = 0 : CB.Text = "="
             Case 1
                 CB.Enabled = True
@@ -449,16 +449,26 @@ Module CItem
                 CB.SelectedIndex = 2 : CB.Text = 4
             Case Else
                 ' Any other value is shown as text, but the box is disabled so it cannot be
-                ' changed from the list.
+                ' changed from the list. Tag keeps the value for SetFlag.
                 CB.Text = dwFlag
+                CB.Tag = dwFlag
                 CB.Enabled = False
                 CB.SelectedIndex = 0
         End Select
     End Sub
 
     Public Function SetFlag(ByVal CB As ComboBox) As String
-        ' The text is returned verbatim, including a value GetFlag could not map.
-        Return CB.Text
+        ' The list entries save as their codes; a value GetFlag could not map (the box is then
+        ' disabled) saves unchanged.
+        If Not CB.Enabled Then Return CB.Tag
+        Select Case CB.SelectedIndex
+            Case 1
+                Return eItemFlag.Bind
+            Case 2
+                Return eItemFlag.Soul
+            Case Else
+                Return eItemFlag.None
+        End Select
     End Function
 
     Public Function GetHanded(ByVal dwHanded As String) As Integer

@@ -49,7 +49,9 @@ Public Class ItemEditor
 
         If Not INI.InitSettings() Then
             MessageBox.Show("Could not find Ruby.ini!", "Ruby - Item Editor", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            Application.Exit()
+            ' Application.Exit here, before the message loop runs, leaves the process alive under Mono
+            ' with no window; End stops it, as after any other missing file.
+            End
         End If
 
         ' Quotes are stripped so the name can be used as a file path.
@@ -288,22 +290,27 @@ Public Class ItemEditor
                 Name = CItem.GetItemString(ResData.Item(i).szName)
                 TicketIndex = ProjectCmn.GetTicketIndex(Name)
 
-                ' Remove Script
-                f = ResData.Text.ptrStringArray.IndexOf(Name)
-                ' The four removals all use f - 1 because each RemoveAt shifts the rest down. If
-                ' the name is at 10, entries 9, 10, 11 and 12 are removed. The name must be in the
-                ' list with one entry before it.
-                ResData.Text.ptrStringArray.RemoveAt(f - 1)
-                ResData.Text.ptrStringArray.RemoveAt(f - 1)
-                ResData.Text.ptrStringArray.RemoveAt(f - 1)
-                ResData.Text.ptrStringArray.RemoveAt(f - 1)
+                ' Remove Script, only where a string table is loaded
+                If INI.__NeedStringList Then
+                    f = ResData.Text.ptrStringArray.IndexOf(Name)
+                    ' The four removals all use f - 1 because each RemoveAt shifts the rest down. If
+                    ' the name is at 10, entries 9, 10, 11 and 12 are removed. The name must be in the
+                    ' list with one entry before it.
+                    ResData.Text.ptrStringArray.RemoveAt(f - 1)
+                    ResData.Text.ptrStringArray.RemoveAt(f - 1)
+                    ResData.Text.ptrStringArray.RemoveAt(f - 1)
+                    ResData.Text.ptrStringArray.RemoveAt(f - 1)
+                    ProjectCmn.IsUpdated(0) = True
+                End If
 
                 ' The slot is set to Nothing rather than removed, so every other item's index
                 ' stays as it was.
                 ResData.Item(i) = Nothing
+                ProjectCmn.IsUpdated(1) = True
 
                 If TicketIndex > -1 Then
                     ResData.Ticket(TicketIndex) = Nothing
+                    ProjectCmn.IsUpdated(3) = True
                 End If
 
                 ' Reset so Save and Reset ignore the removed item until another row is picked.
