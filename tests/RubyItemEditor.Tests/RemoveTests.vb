@@ -1,0 +1,54 @@
+''' <summary>
+''' Item > Remove, answered Yes, then Menu > Save, and the files loaded again.
+''' </summary>
+Public Class RemoveTests
+    Private Shared Sub RemoveSaveAndReload(Name As String)
+        Dim Editor As ItemEditor = ShowEditor()
+        Selects(Editor, Name)
+        AnswerNextDialog("Yes")
+        Editor.RemoveToolStripMenuItem.PerformClick()
+        Assert.Equal("Removed """ & Name & """", Editor.ToolStripStatusLabel1.Text)
+        Editor.SaveToolStripMenuItem.PerformClick()
+        Assert.Equal("Saved successfully!", Editor.ToolStripStatusLabel1.Text)
+        Reset()
+        LoadAll()
+    End Sub
+
+    Private Shared Sub AssertTheOtherItemsAsTheyWere()
+        Assert.Equal(7, ProjectCmn.ItemCount)
+        Dim Rows As New List(Of String)
+        For Each Row As String In Lines(IO.Path.Combine(ExampleFolder, "propItem.txt"))
+            If Not Row.Contains("II_SYS_TICKET_ISLAND") Then Rows.Add(Row)
+        Next
+        Dim Saved As New List(Of String)
+        For Each Row As String In Lines("propItem.txt").Skip(1)
+            Saved.Add(Row.TrimEnd(ControlChars.Tab))
+        Next
+        Assert.Equal(Rows, Saved)
+        Assert.Equal(0, ProjectCmn.TicketCount)
+    End Sub
+
+    <Fact>
+    Public Sub RemovedItemIsGoneWithItsStringsAndTicket()
+        OnUiThread(
+            Sub()
+                Scratch()
+                RemoveSaveAndReload("Island Ticket")
+                AssertTheOtherItemsAsTheyWere()
+                Assert.Equal(28, ResData.Text.ptrStringArray.Count)
+                Assert.DoesNotContain("IDS_PROPITEM_TXT_000014", ResData.Text.ptrStringArray.Cast(Of String))
+                Assert.DoesNotContain("Lets you sail to the island.", ResData.Text.ptrStringArray.Cast(Of String))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub RemoveWorksWithoutAStringTable()
+        OnUiThread(
+            Sub()
+                Scratch("UseStringList 0")
+                RemoveSaveAndReload("IDS_PROPITEM_TXT_000014")
+                AssertTheOtherItemsAsTheyWere()
+                Assert.Equal(IO.File.ReadAllText(IO.Path.Combine(ExampleFolder, "propItem.txt.txt")), IO.File.ReadAllText("propItem.txt.txt"))
+            End Sub)
+    End Sub
+End Class
