@@ -41,7 +41,7 @@ Module Helpers
     End Function
 
     ''' <summary>
-    ''' The program's tables and settings as at its start, in the current folder.
+    ''' The program's tables and settings as ItemEditor_Load leaves them, in the current folder.
     ''' </summary>
     Public Sub Reset()
         ProjectCmn.ItemCount = 0
@@ -51,6 +51,7 @@ Module Helpers
         Array.Clear(ResData.Ticket, 0, ResData.Ticket.Length)
         ResData.Text = New ResData.xText
         INI.InitSettings()
+        INI.__FileName = INI.__FileName.Replace("""", "")
     End Sub
 
     ''' <summary>
@@ -63,7 +64,7 @@ Module Helpers
         ProjectCmn.LoadHeader("defineItemKind.h", ResData.Text.ptrItemKindArray, "WEAPON_")
         ProjectCmn.LoadTicket("ticket.inc")
         If INI.__NeedStringList Then ProjectCmn.LoadString("propItem.txt.txt")
-        ProjectCmn.LoadInc(INI.__FileName.Replace("""", ""))
+        ProjectCmn.LoadInc(INI.__FileName)
         ProjectCmn.LoadModel("mdlDyna.inc")
     End Sub
 
@@ -94,8 +95,8 @@ Module Helpers
         If UpdatePort = 0 Then
             UpdatePort = FreePort()
             UpdateServer.Start(UpdatePort, "Beta 0.3", "http://updates.example/download")
-            Net.WebRequest.DefaultWebProxy = New Net.WebProxy("http://127.0.0.1:" & UpdatePort)
         End If
+        Net.WebRequest.DefaultWebProxy = New Net.WebProxy("http://127.0.0.1:" & UpdatePort)
         Dim Editor As ItemEditor = Global.Ruby___Item_Editor.My.MyProject.Forms.ItemEditor
         Editor.Show()
         Dim Limit As Date = Date.Now.AddSeconds(30)

@@ -21,3 +21,30 @@ Public Class StartTests
             End Sub)
     End Sub
 End Class
+
+Public Class UpdateCheckTests
+    Private Const Address As String = "http://updates.example/Ruby/?From=Ruby_Item_Editor&Info="
+
+    <Fact>
+    Public Sub AsksTheStandInThroughTheProxySettingAndGetsNothingWhenNoneAnswers()
+        Dim Saved As Net.IWebProxy = Net.WebRequest.DefaultWebProxy
+        Try
+            Dim Port As Integer = FreePort()
+            UpdateServer.Start(Port, "Beta 0.4", "http://updates.example/Ruby/setup.exe")
+            Net.WebRequest.DefaultWebProxy = New Net.WebProxy("http://127.0.0.1:" & Port)
+            Assert.Equal("Beta 0.4", Ruby.xHttp.GetResponse(Address & "Version"))
+            Assert.Equal("http://updates.example/Ruby/setup.exe", Ruby.xHttp.GetResponse(Address & "Download"))
+            Net.WebRequest.DefaultWebProxy = New Net.WebProxy("http://127.0.0.1:" & FreePort())
+            Assert.Equal("", Ruby.xHttp.GetResponse(Address & "Version"))
+        Finally
+            Net.WebRequest.DefaultWebProxy = Saved
+        End Try
+    End Sub
+End Class
+
+Public Class ResourceTests
+    <Fact>
+    Public Sub ClearRunsAsTheResourceThreadCallsIt()
+        Resource.Clear()
+    End Sub
+End Class
