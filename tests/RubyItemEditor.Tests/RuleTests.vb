@@ -12,7 +12,7 @@ Public Class RuleTests
         LoadExample()
         Dim Map As ArrayList = ResData.Text.ptrMapArray
         Assert.Equal("3", ProjectCmn.GetID("WI_WORLD_ISLAND", Map))
-        Assert.Equal("=", ProjectCmn.GetID("=", Map, "="))
+        Assert.Equal("x", ProjectCmn.GetID("=", New ArrayList From {"=", "5"}, "x"))
         Assert.Equal("-1", ProjectCmn.GetID("WI_WORLD_MOON", Map))
         Assert.Equal("WI_WORLD_HARBOR", ProjectCmn.GetDefine("2", Map, "0", "WI_"))
         Assert.Equal("=", ProjectCmn.GetDefine("=", Map))

@@ -6,8 +6,9 @@ Public Class StartTests
                 Scratch()
                 LoadAll()
                 ProjectCmn.AddItems()
+                Dim List As ListView = Global.Ruby___Item_Editor.My.MyProject.Forms.ItemEditor.ListView1
                 Dim Colours As New Dictionary(Of String, Color)
-                For Each Row As ListViewItem In Global.Ruby___Item_Editor.My.MyProject.Forms.ItemEditor.ListView1.Items
+                For Each Row As ListViewItem In List.Items
                     Colours(Row.Text) = Row.BackColor
                 Next
                 Assert.Equal(8, Colours.Count)
@@ -16,8 +17,8 @@ Public Class StartTests
                 Assert.Equal(Color.DarkViolet, Colours("Shadow Dagger@"))
                 Assert.Equal(Color.DeepSkyBlue, Colours("Leather Boots (M)"))
                 Assert.Equal(Color.DeepPink, Colours("Silk Gloves (F)"))
-                Assert.NotEqual(Color.Green, Colours("Wooden Sword"))
-                Assert.NotEqual(Color.DarkViolet, Colours("Wooden Sword"))
+                Assert.Equal(List.BackColor, Colours("Wooden Sword"))
+                Assert.Equal(List.BackColor, Colours("Island Ticket"))
             End Sub)
     End Sub
 End Class
