@@ -49,8 +49,9 @@ Public Class ItemEditor
 
         If Not INI.InitSettings() Then
             MessageBox.Show("Could not find Ruby.ini!", "Ruby - Item Editor", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            ' Application.Exit here, before the message loop runs, leaves the process alive under Mono
-            ' with no window; End stops it, as after any other missing file.
+            ' Application.Exit raises FormClosing, whose End hangs under Mono inside Application.Exit
+            ' and leaves the process alive with no window; End stops it, as after any other missing
+            ' file.
             End
         End If
 

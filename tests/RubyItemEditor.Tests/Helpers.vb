@@ -28,7 +28,7 @@ Module Helpers
     ''' A scratch copy of example/ as the current folder, Ruby.ini changed by the given lines, and
     ''' the program's tables as at its start.
     ''' </summary>
-    Public Function Scratch(ParamArray IniLines As String()) As String
+    Public Sub Scratch(ParamArray IniLines As String())
         Dim Folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "ruby-test-" & Guid.NewGuid().ToString("N"))
         IO.Directory.CreateDirectory(Folder)
         For Each File As String In IO.Directory.GetFiles(ExampleFolder)
@@ -37,8 +37,7 @@ Module Helpers
         If IniLines.Length > 0 Then IO.File.AppendAllLines(IO.Path.Combine(Folder, "Ruby.ini"), IniLines)
         Environment.CurrentDirectory = Folder
         Reset()
-        Return Folder
-    End Function
+    End Sub
 
     ''' <summary>
     ''' The program's tables and settings as ItemEditor_Load leaves them, in the current folder.

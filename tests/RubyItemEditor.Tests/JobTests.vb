@@ -68,7 +68,7 @@ Public Class JobTests
     Public Sub SaveWritesOnlyTheChangedTables()
         OnUiThread(
             Sub()
-                Dim Folder As String = Scratch()
+                Scratch()
                 Dim Editor As ItemEditor = ShowEditor()
                 Selects(Editor, "Silk Gloves (F)")
                 Editor.TB_Description.Text = "Gloves of fine silk."

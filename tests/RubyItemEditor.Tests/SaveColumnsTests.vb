@@ -2,7 +2,7 @@
 ''' An item applied unchanged and saved keeps its flag, attack speed and Version 16 columns.
 ''' </summary>
 Public Class SaveColumnsTests
-    Private Shared Function ApplyEachItemUnchangedAndSave() As String()
+    Private Shared Sub ApplyEachItemUnchangedAndSave()
         Dim Rows As String() = Lines("propItem.txt")
         Dim Editor As ItemEditor = ShowEditor()
         For i As Integer = 0 To ProjectCmn.ItemCount - 1
@@ -13,8 +13,7 @@ Public Class SaveColumnsTests
         ProjectCmn.IsUpdated(1) = True
         Editor.SaveToolStripMenuItem.PerformClick()
         Assert.Equal(Rows, Lines("propItem.txt").Skip(1).Select(Function(Row) Row.TrimEnd(ControlChars.Tab)))
-        Return Rows
-    End Function
+    End Sub
 
     <Fact>
     Public Sub Version15RowsComeBackTheSame()
