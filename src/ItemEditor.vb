@@ -197,7 +197,16 @@ Public Class ItemEditor
     Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles Button1.Click
 
         If CurrentIndex > -1 Then
+            ' The row's text is the key by which the list finds the item, so the item's row takes
+            ' the applied name.
+            Dim Name As String = CItem.GetItemString(ResData.Item(CurrentIndex).szName)
             ProjectCmn.SetItem(CurrentIndex)
+            For Each Row As ListViewItem In ListView1.Items
+                If Row.Text = Name Then
+                    Row.Text = CItem.GetItemString(ResData.Item(CurrentIndex).szName)
+                    Exit For
+                End If
+            Next
         End If
 
     End Sub

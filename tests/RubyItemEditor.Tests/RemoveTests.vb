@@ -2,8 +2,7 @@
 ''' Item > Remove, answered Yes, then Menu > Save, and the files loaded again.
 ''' </summary>
 Public Class RemoveTests
-    Private Shared Sub RemoveSaveAndReload(Name As String)
-        Dim Editor As ItemEditor = ShowEditor()
+    Private Shared Sub RemoveSaveAndReload(Editor As ItemEditor, Name As String)
         Selects(Editor, Name)
         AnswerNextDialog("Yes")
         Editor.RemoveToolStripMenuItem.PerformClick()
@@ -33,7 +32,7 @@ Public Class RemoveTests
         OnUiThread(
             Sub()
                 Scratch()
-                RemoveSaveAndReload("Island Ticket")
+                RemoveSaveAndReload(ShowEditor(), "Island Ticket")
                 AssertTheOtherItemsAsTheyWere()
                 Assert.Equal(28, ResData.Text.ptrStringArray.Count)
                 Assert.DoesNotContain("IDS_PROPITEM_TXT_000014", ResData.Text.ptrStringArray.Cast(Of String))
@@ -46,9 +45,28 @@ Public Class RemoveTests
         OnUiThread(
             Sub()
                 Scratch("UseStringList 0")
-                RemoveSaveAndReload("IDS_PROPITEM_TXT_000014")
+                RemoveSaveAndReload(ShowEditor(), "IDS_PROPITEM_TXT_000014")
                 AssertTheOtherItemsAsTheyWere()
                 Assert.Equal(IO.File.ReadAllText(IO.Path.Combine(ExampleFolder, "propItem.txt.txt")), IO.File.ReadAllText("propItem.txt.txt"))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AppliedNameIsTheRowThatOpensAndRemovesTheItem()
+        OnUiThread(
+            Sub()
+                Scratch()
+                Dim Editor As ItemEditor = ShowEditor()
+                Selects(Editor, "Wooden Sword")
+                Editor.TB_Name.Text = "Oak Sword"
+                Editor.Button1.PerformClick()
+                Selects(Editor, "Hero Blade")
+                Selects(Editor, "Oak Sword")
+                Assert.Equal("21", Editor.TB_ID.Text)
+                RemoveSaveAndReload(Editor, "Oak Sword")
+                Assert.Equal(7, ProjectCmn.ItemCount)
+                Assert.DoesNotContain("II_WEA_SWD_WOODEN", IO.File.ReadAllText("propItem.txt"))
+                Assert.DoesNotContain("Oak Sword", IO.File.ReadAllText("propItem.txt.txt"))
             End Sub)
     End Sub
 End Class
