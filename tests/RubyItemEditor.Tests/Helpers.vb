@@ -7,7 +7,7 @@
 ''' </summary>
 Module Helpers
     Public ReadOnly ExampleFolder As String = FindExample()
-    Private UpdatePort As Integer = 0
+    Private ReadOnly UpdatePorts As New Dictionary(Of String, Integer)
 
     Private Function FindExample() As String
         Dim Folder As String = AppDomain.CurrentDomain.BaseDirectory
@@ -88,22 +88,30 @@ Module Helpers
 
     ''' <summary>
     ''' The main form of this thread, shown and loaded as at the program's start, with its update
-    ''' check sent through a proxy setting to the update stand-in announcing this version.
+    ''' check sent through a proxy setting to an update stand-in announcing Announced, by default
+    ''' this version.
     ''' </summary>
-    Public Function ShowEditor() As ItemEditor
-        If UpdatePort = 0 Then
-            UpdatePort = FreePort()
-            UpdateServer.Start(UpdatePort, "Beta 0.3", "http://updates.example/download")
+    Public Function ShowEditor(Optional Announced As String = "Beta 0.3") As ItemEditor
+        If Not UpdatePorts.ContainsKey(Announced) Then
+            UpdatePorts(Announced) = FreePort()
+            UpdateServer.Start(UpdatePorts(Announced), Announced, "http://updates.example/download")
         End If
-        Net.WebRequest.DefaultWebProxy = New Net.WebProxy("http://127.0.0.1:" & UpdatePort)
+        Net.WebRequest.DefaultWebProxy = New Net.WebProxy("http://127.0.0.1:" & UpdatePorts(Announced))
         Dim Editor As ItemEditor = Global.Ruby___Item_Editor.My.MyProject.Forms.ItemEditor
         Editor.Show()
-        Dim Limit As Date = Date.Now.AddSeconds(30)
-        Do Until Editor.ToolStripStatusLabel1.Text = "Ready" OrElse Date.Now > Limit
-            Application.DoEvents()
-        Loop
+        WaitUntil(Function() Editor.ToolStripStatusLabel1.Text = "Ready")
         Return Editor
     End Function
+
+    ''' <summary>
+    ''' Runs the UI thread's events until Done is true, for 30 seconds at the most.
+    ''' </summary>
+    Public Sub WaitUntil(Done As Func(Of Boolean))
+        Dim Limit As Date = Date.Now.AddSeconds(30)
+        Do Until Done() OrElse Date.Now > Limit
+            Application.DoEvents()
+        Loop
+    End Sub
 
     Public Sub Selects(Editor As ItemEditor, Name As String)
         For Each Row As ListViewItem In Editor.ListView1.Items
@@ -113,14 +121,22 @@ Module Helpers
     End Sub
 
     ''' <summary>
+    ''' The caption and text of the dialog that AnswerNextDialog answered last, as "caption: text";
+    ''' Mono's MessageBox keeps its text in a field of its own.
+    ''' </summary>
+    Public Answered As String = Nothing
+
+    ''' <summary>
     ''' Clicks the button named Answer on the next dialog that opens over the editor, from a timer
-    ''' on the UI thread while the dialog's own loop runs, after typing Typed into its text box.
+    ''' on the UI thread while the dialog's own loop runs, after typing Typed into its text box. A
+    ''' dialog shown by another thread is answered too, so the timer walks a copy of the open forms.
     ''' </summary>
     Public Sub AnswerNextDialog(Answer As String, Optional Typed As String = Nothing)
+        Answered = Nothing
         Dim Clock As New Timer With {.Interval = 200}
         AddHandler Clock.Tick,
             Sub()
-                For Each Dialog As Form In Application.OpenForms
+                For Each Dialog As Form In Application.OpenForms.Cast(Of Form).ToArray()
                     If TypeOf Dialog Is ItemEditor Then Continue For
                     For Each Control As Control In AllControls(Dialog)
                         If Typed IsNot Nothing AndAlso TypeOf Control Is TextBox Then Control.Text = Typed
@@ -128,6 +144,7 @@ Module Helpers
                     For Each Control As Control In AllControls(Dialog)
                         If TypeOf Control Is Button AndAlso Control.Text.Replace("&", "") = Answer Then
                             Clock.Stop()
+                            Answered = Dialog.Text & ": " & Dialog.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(Dialog)
                             CType(Control, Button).PerformClick()
                             Return
                         End If

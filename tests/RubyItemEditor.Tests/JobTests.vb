@@ -85,6 +85,29 @@ Public Class JobTests
     End Sub
 
     <Fact>
+    Public Sub CloseIsRefusedWhileSaving()
+        OnUiThread(
+            Sub()
+                Scratch()
+                Dim Editor As ItemEditor = ShowEditor()
+                Selects(Editor, "Wooden Sword")
+                Editor.TB_Description.Text = "A sword for practice."
+                Editor.Button1.PerformClick()
+                Dim Closing As Boolean = False
+                AddHandler Editor.FormClosing, Sub() Closing = True
+                AnswerNextDialog("OK")
+                ' Save calls DoEvents while it writes a changed table, so the queued click runs
+                ' inside it.
+                Editor.BeginInvoke(New Action(AddressOf Editor.CloseToolStripMenuItem.PerformClick))
+                Editor.SaveToolStripMenuItem.PerformClick()
+                Assert.Equal("Ruby: Please wait until all tasks have been completed. Otherwise, data loss can occur.", Answered)
+                Assert.False(Closing)
+                Assert.Equal("Saved successfully!", Editor.ToolStripStatusLabel1.Text)
+                Assert.True(Editor.Visible)
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub SearchThenFindNextWrapsToTheTop()
         OnUiThread(
             Sub()

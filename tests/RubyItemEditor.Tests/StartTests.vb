@@ -41,6 +41,20 @@ Public Class UpdateCheckTests
             Net.WebRequest.DefaultWebProxy = Saved
         End Try
     End Sub
+
+    <Fact>
+    Public Sub AnotherVersionAsksWhetherToUpdateAndNoGoesOn()
+        OnUiThread(
+            Sub()
+                Scratch()
+                AnswerNextDialog("No")
+                Dim Editor As ItemEditor = ShowEditor("Beta 0.4")
+                WaitUntil(Function() Answered IsNot Nothing)
+                Assert.Equal("Ruby - Update: There is a new update available." & vbCrLf & "Would you like to update ?", Answered)
+                Assert.True(Editor.Visible)
+                Assert.Equal(8, Editor.ListView1.Items.Count)
+            End Sub)
+    End Sub
 End Class
 
 Public Class ResourceTests
