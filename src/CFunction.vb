@@ -27,7 +27,7 @@ Module CFunction
     ''' </summary>
     Public Sub Save()
 
-        Dim dwData As ULong
+        Dim dwData As Integer
         Dim tmpData As String = Nothing
         Dim gIdx As Integer
 
@@ -298,8 +298,10 @@ Module CFunction
         'Save mdlDyna.inc
         If IsUpdated(2) Then
             ItemEditor.ToolStripStatusLabel1.Text = "Saving mdlDyna.inc"
-            SafeDelete("mdlDyna.inc")
-            ' mdlDyna.inc gets no header line. Each model entry is written unchanged as one line.
+            ' Emptied rather than deleted, so that an empty model list still leaves the file that
+            ' the next start reads. mdlDyna.inc gets no header line. Each model entry is written
+            ' unchanged as one line.
+            File.WriteAllText("mdlDyna.inc", "")
             For dwData = 0 To ResData.Text.ptrModelArray.Count - 1
                 If (dwData Mod 100 = 0) Then
                     ItemEditor.ToolStripStatusLabel1.Text = "Saving mdlDyna.inc (" & Math.Round(dwData / ResData.Text.ptrModelArray.Count * 100) & "%)"

@@ -85,6 +85,22 @@ Public Class JobTests
     End Sub
 
     <Fact>
+    Public Sub SaveLeavesAnEmptyModelListAsAnEmptyFile()
+        OnUiThread(
+            Sub()
+                Scratch()
+                IO.File.WriteAllText("mdlDyna.inc", "")
+                Dim Editor As ItemEditor = ShowEditor()
+                Selects(Editor, "Wooden Sword")
+                Editor.TB_MODEL.Text = "oak_sword"
+                Editor.Button1.PerformClick()
+                Editor.SaveToolStripMenuItem.PerformClick()
+                Assert.Equal("Saved successfully!", Editor.ToolStripStatusLabel1.Text)
+                Assert.Equal("", IO.File.ReadAllText("mdlDyna.inc"))
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub CloseIsRefusedWhileSaving()
         OnUiThread(
             Sub()
