@@ -448,8 +448,9 @@ Module CItem
                 CB.Enabled = True
                 CB.SelectedIndex = 2 : CB.Text = 4
             Case Else
-                ' Any other value is shown as text, but the box is disabled so it cannot be
-                ' changed from the list. Tag keeps the value for SetFlag.
+                ' A DropDownList box shows only its own entries, so any other value shows as list
+                ' item 0 in either order. The box is disabled so it cannot be changed from the
+                ' list, and Tag keeps the value for SetFlag.
                 CB.Text = dwFlag
                 CB.Tag = dwFlag
                 CB.Enabled = False
