@@ -518,6 +518,11 @@ Module ProjectCmn
    EditCheck(0, Item(Index).szComment, ItemEditor.TB_Description.Text)
   End If
 
+  ' A weapon type that is no map define shows as "=" in the map ID box, and is kept while the box
+  ' still shows what GetItem put there.
+  Dim WeaponType As String = Item(Index).dwWeaponType
+  If ItemEditor.TB_BLINKWING_ID.Text <> GetID(WeaponType, Text.ptrMapArray, "=") Then WeaponType = GetDefine(ItemEditor.TB_BLINKWING_ID.Text, Text.ptrMapArray, "=", "WI_")
+
   ' These checks must run before the assignments below. Each compares the stored value with the
   ' form value, so after the assignments every comparison would be equal and no group would be
   ' flagged.
@@ -544,7 +549,7 @@ Module ProjectCmn
    EditCheck(1, Item(Index).nAdjParamVal1, SetInteger(.NUD_DST_VALUE1.Value))
    EditCheck(1, Item(Index).nAdjParamVal2, SetInteger(.NUD_DST_VALUE2.Value))
    EditCheck(1, Item(Index).nAdjParamVal3, SetInteger(.NUD_DST_VALUE3.Value))
-   EditCheck(1, Item(Index).dwWeaponType, GetDefine(.TB_BLINKWING_ID.Text, Text.ptrMapArray, ",", "WI_"))
+   EditCheck(1, Item(Index).dwWeaponType, WeaponType)
    EditCheck(1, Item(Index).dwItemAtkOrder1, .TB_BLINKWING_X.Text)
    EditCheck(1, Item(Index).dwItemAtkOrder2, .TB_BLINKWING_Y.Text)
    EditCheck(1, Item(Index).dwItemAtkOrder3, .TB_BLINKWING_Z.Text)
@@ -592,7 +597,7 @@ Module ProjectCmn
    Item(Index).nAdjParamVal1 = SetInteger(.NUD_DST_VALUE1.Value)
    Item(Index).nAdjParamVal2 = SetInteger(.NUD_DST_VALUE2.Value)
    Item(Index).nAdjParamVal3 = SetInteger(.NUD_DST_VALUE3.Value)
-   Item(Index).dwWeaponType = GetDefine(.TB_BLINKWING_ID.Text, Text.ptrMapArray, "=", "WI_")
+   Item(Index).dwWeaponType = WeaponType
    Item(Index).dwItemAtkOrder1 = .TB_BLINKWING_X.Text
    Item(Index).dwItemAtkOrder2 = .TB_BLINKWING_Y.Text
    Item(Index).dwItemAtkOrder3 = .TB_BLINKWING_Z.Text
