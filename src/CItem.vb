@@ -314,9 +314,9 @@ Module CItem
 
         Dim FindT As String = Nothing
         For i As Integer = 0 To ResData.Text.ptrModelArray.Count - 1
-            ' InStr returns a 1-based position, so any nonzero position counts as a match. The
-            ' first line containing dwID anywhere in it is used.
-            If InStr(ResData.Text.ptrModelArray(i), dwID) Then
+            ' The first line that holds dwID as one of its white-space separated tokens is used,
+            ' so an id that is only part of another id does not match.
+            If Array.IndexOf(Convert.ToString(ResData.Text.ptrModelArray(i)).Split(), dwID) > -1 Then
                 FindT = ResData.Text.ptrModelArray(i) : Exit For
             End If
         Next
@@ -343,7 +343,7 @@ Module CItem
 
         Dim FindT As String = Nothing
         For i As Integer = 0 To ResData.Text.ptrModelArray.Count - 1
-            If InStr(ResData.Text.ptrModelArray(i), dwID) Then
+            If Array.IndexOf(Convert.ToString(ResData.Text.ptrModelArray(i)).Split(), dwID) > -1 Then
                 FindT = ResData.Text.ptrModelArray(i)
                 mIndex = i
                 Exit For
