@@ -21,8 +21,11 @@ Module CItem
         End If
 
         ' ptrStringArray is read as pairs with the id directly before its text, so the id is the
-        ' entry just before the first occurrence of Text. Text must be present in the list.
-        Return ResData.Text.ptrStringArray(ResData.Text.ptrStringArray.IndexOf(Text) - 1)
+        ' entry just before the first occurrence of Text. A Text that is not in the list is its
+        ' own id, as GetItemString shows an id whose text is missing.
+        Dim f As Integer = ResData.Text.ptrStringArray.IndexOf(Text)
+        If f < 0 Then Return Text
+        Return ResData.Text.ptrStringArray(f - 1)
     End Function
     Public Function GetItemString(ByVal IDS As String) As String
         If (IDS.StartsWith(ChrW(&H22)) AndAlso IDS.EndsWith(ChrW(&H22))) OrElse Not INI.__NeedStringList Then
@@ -30,8 +33,10 @@ Module CItem
         End If
 
         ' This is the mirror of GetItemIDS: the text is the entry directly after the first
-        ' occurrence of the id.
-        Return ResData.Text.ptrStringArray(ResData.Text.ptrStringArray.IndexOf(IDS) + 1)
+        ' occurrence of the id. An id that is not in the list is shown as it is.
+        Dim f As Integer = ResData.Text.ptrStringArray.IndexOf(IDS)
+        If f < 0 Then Return IDS
+        Return ResData.Text.ptrStringArray(f + 1)
     End Function
 
     Public Function IsType(ByRef ItemString As String, ByVal Type As eWeaponType) As Boolean

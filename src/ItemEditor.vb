@@ -300,12 +300,11 @@ Public Class ItemEditor
                 Name = CItem.GetItemString(ResData.Item(i).szName)
                 TicketIndex = ProjectCmn.GetTicketIndex(Name)
 
-                ' Remove Script, only where a string table is loaded
-                If INI.__NeedStringList Then
+                ' Remove Script, only where a string table is loaded and holds the name
+                If INI.__NeedStringList AndAlso ResData.Text.ptrStringArray.Contains(Name) Then
                     f = ResData.Text.ptrStringArray.IndexOf(Name)
                     ' The four removals all use f - 1 because each RemoveAt shifts the rest down. If
-                    ' the name is at 10, entries 9, 10, 11 and 12 are removed. The name must be in the
-                    ' list with one entry before it.
+                    ' the name is at 10, entries 9, 10, 11 and 12 are removed.
                     ResData.Text.ptrStringArray.RemoveAt(f - 1)
                     ResData.Text.ptrStringArray.RemoveAt(f - 1)
                     ResData.Text.ptrStringArray.RemoveAt(f - 1)

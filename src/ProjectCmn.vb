@@ -378,10 +378,12 @@ Module ProjectCmn
  End Function
 
  ''' <summary>
- ''' This overwrites the text stored right after the key IDS.
+ ''' This overwrites the text stored right after the key IDS. A key that is not in the list
+ ''' changes nothing.
  ''' </summary>
  Public Sub SetAt(ByRef ptrArray As ArrayList, IDS As String, Text As String)
-  ptrArray(ptrArray.IndexOf(IDS) + 1) = Text
+  Dim f As Integer = ptrArray.IndexOf(IDS)
+  If f > -1 Then ptrArray(f + 1) = Text
  End Sub
 
  ''' <summary>

@@ -52,6 +52,22 @@ Public Class RemoveTests
     End Sub
 
     <Fact>
+    Public Sub AnItemWhoseStringsAreNotInTheTableIsAppliedAndRemoved()
+        OnUiThread(
+            Sub()
+                Scratch()
+                IO.File.WriteAllLines("propItem.txt.txt", Lines("propItem.txt.txt").Take(14))
+                Dim Editor As ItemEditor = ShowEditor()
+                Selects(Editor, "IDS_PROPITEM_TXT_000014")
+                Editor.Button1.PerformClick()
+                Selects(Editor, "Wooden Sword")
+                Assert.Equal("21", Editor.TB_ID.Text)
+                RemoveSaveAndReload(Editor, "IDS_PROPITEM_TXT_000014")
+                AssertTheOtherItemsAsTheyWere()
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub AppliedNameIsTheRowThatOpensAndRemovesTheItem()
         OnUiThread(
             Sub()
