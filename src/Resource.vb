@@ -5,9 +5,9 @@ Public Class Resource
     SetLastError:=True)> _
     Private Shared Function SetProcessWorkingSetSize(ByVal hProcess As IntPtr, ByVal dwMinimumWorkingSetSize As IntPtr, ByVal dwMaximumWorkingSetSize As IntPtr) As Integer
     End Function
-    Public Shared Function Clear() As Integer
+    Public Shared Sub Clear()
         ' Passing -1 for both sizes asks Windows to trim the working set. The sizes are SIZE_T, as
         ' wide as a pointer. Trimmed pages are paged back in on next use.
         SetProcessWorkingSetSize(System.Diagnostics.Process.GetCurrentProcess().Handle, New IntPtr(-1), New IntPtr(-1))
-    End Function
+    End Sub
 End Class
