@@ -16,7 +16,7 @@ Module CItem
     Public Function GetItemIDS(ByVal Text As String) As String
         ' A double-quoted Text is already a literal, and when the string list is not needed names
         ' and ids are the same, so both cases pass through unchanged.
-        If (Text.StartsWith(ChrW(&H22)) AndAlso Text.EndsWith(ChrW(&H22))) OrElse Not INI.__NeedStringList Then
+        If (Text.StartsWith(ControlChars.Quote) AndAlso Text.EndsWith(ControlChars.Quote)) OrElse Not INI.__NeedStringList Then
             Return Text
         End If
 
@@ -28,7 +28,7 @@ Module CItem
         Return ResData.Text.ptrStringArray(f - 1)
     End Function
     Public Function GetItemString(ByVal IDS As String) As String
-        If (IDS.StartsWith(ChrW(&H22)) AndAlso IDS.EndsWith(ChrW(&H22))) OrElse Not INI.__NeedStringList Then
+        If (IDS.StartsWith(ControlChars.Quote) AndAlso IDS.EndsWith(ControlChars.Quote)) OrElse Not INI.__NeedStringList Then
             Return IDS
         End If
 
@@ -370,7 +370,7 @@ Module CItem
                 If Not dwModel = "" Then
                     LoadIt(0) = dwModel
                     For i As Integer = 0 To LoadIt.Count - 1
-                        FindT &= LoadIt(i) & ChrW(&H9)
+                        FindT &= LoadIt(i) & vbTab
                     Next
                 End If
 

@@ -59,7 +59,7 @@ Public Class ItemEditor
         INI.__FileName = INI.__FileName.Replace(ControlChars.Quote, String.Empty)
 
         ' Title
-        Me.Text = Me.Text & " Beta 0.3"
+        Me.Text = Me.Text & " " & Version
 
     End Sub
 
