@@ -77,7 +77,6 @@ Public Class ItemEditor
         UpdateThread.Start()
         If INI.__ClearResources Then ResourceThread.Start()
 
-        ' Stage 1 Load 
         ToolStripStatusLabel1.Text = "Init Bindings"
         CFunction.InitBindings()
 
