@@ -11,17 +11,17 @@ Public Class ItemEditor
     Private Sub CheckUpdate()
 
         If My.Computer.Network.IsAvailable Then
-            Dim LatestVersion, NewVersion As String
+            Dim NewVersion, DownloadAddress As String
 
             NewVersion = Ruby.xHttp.GetResponse("http://updates.example/Ruby/?From=Ruby_Item_Editor&Info=Version")
-            LatestVersion = Ruby.xHttp.GetResponse("http://updates.example/Ruby/?From=Ruby_Item_Editor&Info=Download")
+            DownloadAddress = Ruby.xHttp.GetResponse("http://updates.example/Ruby/?From=Ruby_Item_Editor&Info=Download")
 
             ' Any difference from Version prompts, not only a higher one.
             If NewVersion <> Version Then
                 If MessageBox.Show("There is a new update available." + vbCrLf + "Would you like to update ?", "Ruby - Update", MessageBoxButtons.YesNo, MessageBoxIcon.Information) = Windows.Forms.DialogResult.Yes Then
                     Dim DownloadUri As Uri = Nothing
                     ' The download is opened only for an absolute http or https address.
-                    If Uri.TryCreate(LatestVersion, UriKind.Absolute, DownloadUri) AndAlso (DownloadUri.Scheme = Uri.UriSchemeHttp OrElse DownloadUri.Scheme = Uri.UriSchemeHttps) Then
+                    If Uri.TryCreate(DownloadAddress, UriKind.Absolute, DownloadUri) AndAlso (DownloadUri.Scheme = Uri.UriSchemeHttp OrElse DownloadUri.Scheme = Uri.UriSchemeHttps) Then
                         Process.Start(DownloadUri.AbsoluteUri)
                     End If
                 End If
