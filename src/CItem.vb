@@ -327,7 +327,7 @@ Module CItem
         Next
 
         If Not FindT = "" Then
-            If Ruby.Scanner.Load2(FindT) = True Then
+            If Ruby.Scanner.LoadText(FindT) = True Then
                 While Not Ruby.Scanner.Finished
                     LoadIt.Add(Ruby.Scanner.GetToken)
                 End While
@@ -335,7 +335,7 @@ Module CItem
             End If
         End If
 
-        ' An empty entry is always appended, so a missing model or a failed Load2 yields a
+        ' An empty entry is always appended, so a missing model or a failed LoadText yields a
         ' one-item list holding "".
         LoadIt.Add("")
         Return LoadIt
@@ -355,9 +355,9 @@ Module CItem
             End If
         Next
 
-        ' When no line contains dwID, or Load2 fails, ptrModelArray is left untouched.
+        ' When no line contains dwID, or LoadText fails, ptrModelArray is left untouched.
         If Not FindT = "" Then
-            If Ruby.Scanner.Load2(FindT) = True Then
+            If Ruby.Scanner.LoadText(FindT) = True Then
                 While Not Ruby.Scanner.Finished
                     LoadIt.Add(Ruby.Scanner.GetToken)
                 End While

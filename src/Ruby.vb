@@ -14,10 +14,10 @@ Namespace Global.Ruby
 
         Public Shared Function Load(lpszFile As String) As Boolean
             If Not IO.File.Exists(lpszFile) Then Return False
-            Return Load2(IO.File.ReadAllText(lpszFile))
+            Return LoadText(IO.File.ReadAllText(lpszFile))
         End Function
 
-        Public Shared Function Load2(Text As String) As Boolean
+        Public Shared Function LoadText(Text As String) As Boolean
             Data = Text
             Pos = 0
             Token = ""
