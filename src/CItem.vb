@@ -315,21 +315,21 @@ Module CItem
     End Function
 
     Public Function GetItemModel(ByVal dwID As String) As ArrayList
-        Dim LoadIt As New ArrayList
+        Dim Tokens As New ArrayList
 
-        Dim FindT As String = Nothing
+        Dim ModelLine As String = Nothing
         For i As Integer = 0 To ResData.Text.ptrModelArray.Count - 1
             ' The first line that holds dwID as one of its white-space separated tokens is used,
             ' so an id that is only part of another id does not match.
             If Array.IndexOf(Convert.ToString(ResData.Text.ptrModelArray(i)).Split(), dwID) > -1 Then
-                FindT = ResData.Text.ptrModelArray(i) : Exit For
+                ModelLine = ResData.Text.ptrModelArray(i) : Exit For
             End If
         Next
 
-        If Not FindT = "" Then
-            If Ruby.Scanner.LoadText(FindT) = True Then
+        If Not ModelLine = "" Then
+            If Ruby.Scanner.LoadText(ModelLine) = True Then
                 While Not Ruby.Scanner.Finished
-                    LoadIt.Add(Ruby.Scanner.GetToken)
+                    Tokens.Add(Ruby.Scanner.GetToken)
                 End While
                 Ruby.Scanner.Unload()
             End If
@@ -337,44 +337,44 @@ Module CItem
 
         ' An empty entry is always appended, so a missing model or a failed LoadText yields a
         ' one-item list holding "".
-        LoadIt.Add("")
-        Return LoadIt
+        Tokens.Add("")
+        Return Tokens
     End Function
 
     Public Sub SetItemModel(ByVal dwID As String, ByVal dwModel As String)
-        Dim mIndex As UInt64 = 0
+        Dim mIndex As Integer = 0
 
-        Dim LoadIt As New ArrayList
+        Dim Tokens As New ArrayList
 
-        Dim FindT As String = Nothing
+        Dim ModelLine As String = Nothing
         For i As Integer = 0 To ResData.Text.ptrModelArray.Count - 1
             If Array.IndexOf(Convert.ToString(ResData.Text.ptrModelArray(i)).Split(), dwID) > -1 Then
-                FindT = ResData.Text.ptrModelArray(i)
+                ModelLine = ResData.Text.ptrModelArray(i)
                 mIndex = i
                 Exit For
             End If
         Next
 
         ' When no line contains dwID, or LoadText fails, ptrModelArray is left untouched.
-        If Not FindT = "" Then
-            If Ruby.Scanner.LoadText(FindT) = True Then
+        If Not ModelLine = "" Then
+            If Ruby.Scanner.LoadText(ModelLine) = True Then
                 While Not Ruby.Scanner.Finished
-                    LoadIt.Add(Ruby.Scanner.GetToken)
+                    Tokens.Add(Ruby.Scanner.GetToken)
                 End While
-                ' FindT is cleared so the line can be rebuilt from nothing.
-                Ruby.Scanner.Unload() : FindT = Nothing
+                ' ModelLine is cleared so the line can be rebuilt from nothing.
+                Ruby.Scanner.Unload() : ModelLine = Nothing
 
                 ' Only token 0 is replaced, and each token is written followed by a tab, so tokens
-                ' "a" and "b" become "a<tab>b<tab>". When dwModel is empty, FindT stays Nothing
-                ' and the matched line is overwritten with Nothing.
+                ' "a" and "b" become "a<tab>b<tab>". When dwModel is empty, ModelLine stays
+                ' Nothing and the matched line is overwritten with Nothing.
                 If Not dwModel = "" Then
-                    LoadIt(0) = dwModel
-                    For i As Integer = 0 To LoadIt.Count - 1
-                        FindT &= LoadIt(i) & vbTab
+                    Tokens(0) = dwModel
+                    For i As Integer = 0 To Tokens.Count - 1
+                        ModelLine &= Tokens(i) & vbTab
                     Next
                 End If
 
-                ResData.Text.ptrModelArray(mIndex) = FindT
+                ResData.Text.ptrModelArray(mIndex) = ModelLine
             End If
         End If
     End Sub
