@@ -83,25 +83,25 @@ Module CItem
     End Structure
 
     Public Function SetItemSpeed(ByVal Index As Integer) As String
-        Dim I As String = Nothing
+        Dim Speed As String = Nothing
 
         Select Case Index
             Case 0
-                I = "="
+                Speed = "="
             Case 1
-                I = eItemSpeed.VerySlow
+                Speed = eItemSpeed.VerySlow
             Case 2
-                I = eItemSpeed.Slow
+                Speed = eItemSpeed.Slow
             Case 3
-                I = eItemSpeed.Normal
+                Speed = eItemSpeed.Normal
             Case 4
-                I = eItemSpeed.Fast
+                Speed = eItemSpeed.Fast
             ' Any index above 4, or below 0, falls through to VeryFast.
             Case Else
-                I = eItemSpeed.VeryFast
+                Speed = eItemSpeed.VeryFast
         End Select
 
-        Return I.ToString.Replace(",", ".")
+        Return Speed.Replace(",", ".")
     End Function
 
     Public Function GetItemSpeed(ByVal dwSpeed As String) As Integer
@@ -427,14 +427,14 @@ Module CItem
     ''' "=" and 0 stand for each other: GetInteger("=") is 0 and SetInteger(0) is "=". A zero is
     ''' therefore never written as a digit.
     ''' </summary>
-    Public Function GetInteger(ByVal dwLevel As String) As Integer
-        If dwLevel = "=" Then Return 0
-        Return CInt(dwLevel)
+    Public Function GetInteger(ByVal dwValue As String) As Integer
+        If dwValue = "=" Then Return 0
+        Return CInt(dwValue)
     End Function
 
-    Public Function SetInteger(ByVal dwLevel As Integer) As String
-        If dwLevel = 0 Then Return "="
-        Return dwLevel
+    Public Function SetInteger(ByVal dwValue As Integer) As String
+        If dwValue = 0 Then Return "="
+        Return dwValue
     End Function
 
     Public Sub GetFlag(ByVal dwFlag As String, ByVal CB As ComboBox)
