@@ -146,10 +146,10 @@ Module CItem
     End Function
 
     ''' <summary>
-    ''' Index n here and SetItemJob's result must stay in step, so that SetItemJob(GetItemJob(n)) =
+    ''' Index n here and GetItemJob's result must stay in step, so that GetItemJob(SetItemJob(n)) =
     ''' n for 1 to 37. Zero, or anything outside that range, writes "=".
     ''' </summary>
-    Public Function GetItemJob(ByVal Index As Integer) As String
+    Public Function SetItemJob(ByVal Index As Integer) As String
         Select Case Index
             Case 1
                 Return "JOB_VAGRANT"
@@ -231,9 +231,9 @@ Module CItem
     End Function
 
     ''' <summary>
-    ''' Unknown or "=" job text maps to 0, which GetItemJob turns back into "=".
+    ''' Unknown or "=" job text maps to 0, which SetItemJob turns back into "=".
     ''' </summary>
-    Public Function SetItemJob(ByVal nJob As String) As Integer
+    Public Function GetItemJob(ByVal nJob As String) As Integer
         Select Case nJob
             Case "JOB_VAGRANT"
                 Return 1

@@ -474,7 +474,7 @@ Module ProjectCmn
    .TB_Description.Text = GetItemString(Item(Index).szComment)
    .NUD_LEVEL.Value = GetInteger(Item(Index).dwLimitLevel1)
    .NUD_PRICE.Value = GetInteger(Item(Index).dwCost)
-   .CB_JOB.SelectedIndex = SetItemJob(Item(Index).dwItemJob)
+   .CB_JOB.SelectedIndex = GetItemJob(Item(Index).dwItemJob)
    .CB_GENDER.SelectedIndex = GetGender(Item(Index).dwItemSex)
    .CB_SHOPABLE.SelectedIndex = GetShopAble(Item(Index).dwShopAble)
    .NUD_RARITY.Value = GetInteger(Item(Index).dwItemRare)
@@ -531,7 +531,7 @@ Module ProjectCmn
   With ItemEditor
    EditCheck(1, Item(Index).dwLimitLevel1, SetInteger(.NUD_LEVEL.Value))
    EditCheck(1, Item(Index).dwCost, SetInteger(.NUD_PRICE.Value))
-   EditCheck(1, Item(Index).dwItemJob, GetItemJob(.CB_JOB.SelectedIndex))
+   EditCheck(1, Item(Index).dwItemJob, SetItemJob(.CB_JOB.SelectedIndex))
    EditCheck(1, Item(Index).dwItemSex, SetGender(.CB_GENDER.SelectedIndex))
    EditCheck(1, Item(Index).dwShopAble, SetShopAble(.CB_SHOPABLE.SelectedIndex))
    EditCheck(1, Item(Index).dwItemRare, SetInteger(.NUD_RARITY.Value))
@@ -581,7 +581,7 @@ Module ProjectCmn
   With ItemEditor
    Item(Index).dwLimitLevel1 = SetInteger(.NUD_LEVEL.Value)
    Item(Index).dwCost = SetInteger(.NUD_PRICE.Value)
-   Item(Index).dwItemJob = GetItemJob(.CB_JOB.SelectedIndex)
+   Item(Index).dwItemJob = SetItemJob(.CB_JOB.SelectedIndex)
    Item(Index).dwItemSex = SetGender(.CB_GENDER.SelectedIndex)
    Item(Index).dwShopAble = SetShopAble(.CB_SHOPABLE.SelectedIndex)
    Item(Index).dwItemRare = SetInteger(.NUD_RARITY.Value)
