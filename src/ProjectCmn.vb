@@ -437,8 +437,7 @@ Module ProjectCmn
  ''' form. The result is -1 when nothing matches.
  ''' </summary>
  Public Function GetItemIndex(szName As String) As Integer
-  Dim ItemString As String = Nothing
-  ItemString = GetItemIDS(szName)
+  Dim ItemString As String = GetItemIDS(szName)
 
   For i As Integer = 0 To ItemCount - 1
    If Item(i).szName = ItemString Then Return i
@@ -447,8 +446,7 @@ Module ProjectCmn
  End Function
 
  Public Function GetTicketIndex(szName As String) As Integer
-  Dim ID As String = Nothing
-  ID = GetItemID(szName)
+  Dim ID As String = GetItemID(szName)
 
   For i As Integer = 0 To TicketCount - 1
    If Ticket(i).dwID = ID Then Return i
