@@ -44,18 +44,18 @@ Module ProjectCmn
   Loop
  End Sub
 
- Public Sub LoadHeader(lpszFile As String, ByRef Header As ArrayList, ntk As String)
+ Public Sub LoadHeader(lpszFile As String, ByRef Header As ArrayList, Prefix As String)
   If Scanner.Load(lpszFile) = False Then
    MessageBox.Show("Could not find " & lpszFile, "Ruby - Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
    End
   End If
 
   Header = New ArrayList
-  ' Tokens before the first one starting with ntk are discarded, and that token becomes the first
-  ' name.
+  ' Tokens before the first one starting with Prefix are discarded, and that token becomes the
+  ' first name.
   Do
    Scanner.GetToken()
-  Loop Until Scanner.Token.StartsWith(ntk)
+  Loop Until Scanner.Token.StartsWith(Prefix)
   ' Each #define yields its name then its value, so Header alternates name and value. For example,
   ' #define WI_A 7 adds WI_A then 7. GetID and GetDefine rely on this pairing, and #endif ends the
   ' list.
